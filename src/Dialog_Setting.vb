@@ -21,7 +21,7 @@ Public Class Dialog_Setting
 
             With FormMain
                 ' Visibility is recomputed from the settings just cleared, so every quick-open
-                ' button ends up hidden.
+                ' button ends up hidden; the reopen menu's entries are hidden as well.
                 .btnOpenHis1.Visible = (My.Settings.OpenHistory1 <> "")
                 .btnOpenHis2.Visible = (My.Settings.OpenHistory2 <> "")
                 .btnOpenHis3.Visible = (My.Settings.OpenHistory3 <> "")
@@ -32,6 +32,9 @@ Public Class Dialog_Setting
                 .btnOpenHis8.Visible = (My.Settings.OpenHistory8 <> "")
                 .btnOpenHis9.Visible = (My.Settings.OpenHistory9 <> "")
                 .btnOpenHis10.Visible = (My.Settings.OpenHistory10 <> "")
+                For Each item As ToolStripItem In .開き直すToolStripMenuItem.DropDownItems
+                    item.Visible = False
+                Next
 
                 ' The main window's history list is replaced as well, so it stays consistent with
                 ' the emptied settings.

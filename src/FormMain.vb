@@ -121,6 +121,7 @@ Public Class FormMain
         ListRelation.Items.Clear()
 
         ' 開いているファイル履歴の設定
+        listOpenHistory.Clear()
         If My.Settings.OpenHistory1 <> "" Then
             listOpenHistory.Add(My.Settings.OpenHistory1)
             btnOpenHis1.Text = My.Settings.OpenHistory1
@@ -494,8 +495,8 @@ Public Class FormMain
     '--------------------------------------------------------------------------------------
     Private Sub TermMod(ByVal term As TermDAO)
         setFormDetail(term)
-        ' Edits are single-shot, so the loop option is locked. setFormDetail sets only its Checked
-        ' state.
+        ' Edits are single-shot, so the loop option is locked; setFormDetail unlocks it for a new
+        ' term.
         FormDetail.cLoop.Enabled = False
         Dim res As DialogResult = FormDetail.ShowDialog()
         If res = DialogResult.OK Then
@@ -585,6 +586,7 @@ Public Class FormMain
 
                 ' 連続で登録
                 .cLoop.Checked = True
+                .cLoop.Enabled = True
 
                 .txtTerm.Focus()
             Else
@@ -916,7 +918,7 @@ Public Class FormMain
         For i As Integer = 0 To 3
 
             If i = e.Column Then
-                ListTerm.Columns(i).Text = ListTerm.Columns(i).Text & "▼"
+                ListTerm.Columns(i).Text = ListTerm.Columns(i).Text.Replace("▼", "") & "▼"
             Else
                 ' This removes the sort marker from every column except the clicked one.
                 ListTerm.Columns(i).Text = ListTerm.Columns(i).Text.Replace("▼", "")
