@@ -1169,8 +1169,13 @@ Public Class FormMain
         If lblPath.Text <> "" Then
             path = IO.Path.GetDirectoryName(lblPath.Text)
             If My.Computer.FileSystem.DirectoryExists(path) Then
-                ' Process.Start on a folder path opens it in the shell.
-                System.Diagnostics.Process.Start(path)
+                ' Process.Start on a folder path opens it in the shell. Mono cannot do that, so
+                ' elsewhere xdg-open opens it in the desktop's file manager.
+                If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                    System.Diagnostics.Process.Start(path)
+                Else
+                    System.Diagnostics.Process.Start("xdg-open", """" & path & """")
+                End If
             End If
         End If
     End Sub
