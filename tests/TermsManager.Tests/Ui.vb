@@ -16,7 +16,6 @@ Friend NotInheritable Class Ui
 
     Shared Sub New()
         Directory.CreateDirectory(Home)
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Directory.Delete(Home, True)
         For Each name In {"HOME", "XDG_DATA_HOME", "XDG_CONFIG_HOME"}
             Environment.SetEnvironmentVariable(name, Home)
         Next
