@@ -394,11 +394,9 @@ Public Class FormMain
     '--------------------------------------------------------------------------------------
     Public Sub AddTerm(ByVal term As TermDAO)
         ' The first column text is the termMap key used by all click, edit and delete handlers.
-        ' The sub-item order must match the four designer columns.
-        Dim item As ListViewItem = ListTerm.Items.Add(term.TERM)
-        item.SubItems.Add(term.RUBY)
-        item.SubItems.Add(term.Group)
-        item.SubItems.Add(term.STATUS)
+        ' The sub-item order must match the four designer columns. The row is added whole, since
+        ' a column sorter already compares it while it is being added.
+        ListTerm.Items.Add(New ListViewItem({term.TERM, term.RUBY, term.Group, term.STATUS}))
     End Sub
 
 

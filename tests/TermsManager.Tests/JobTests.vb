@@ -240,6 +240,8 @@ Public Class JobTests
                    Ui.Raise(main.ListTerm, "OnColumnClick", New ColumnClickEventArgs(1))
                    Assert.Equal("よみかた▼", main.ListTerm.Columns(1).Text)
                    Assert.Equal("Beta", main.ListTerm.Items(0).Text)
+                   main.TextFilterTerm.Text = "a"
+                   Assert.Equal(2, main.ListTerm.Items.Count)
 
                    Ui.Raise(main.ListTerm, "OnColumnClick", New ColumnClickEventArgs(0))
                    Assert.Equal("よみかた", main.ListTerm.Columns(1).Text)
