@@ -5,12 +5,6 @@ Public Class JobTests
         Return File.ReadAllText(Application.LocalUserAppDataPath & "\temp.$$$")
     End Function
 
-    Private Shared Sub ClearHistory()
-        For i = 1 To 10
-            Ui.Settings("OpenHistory" & i) = ""
-        Next
-    End Sub
-
     Private Shared Sub SelectRow(main As FormMain, text As String)
         main.ListTerm.FindItemWithText(text).Selected = True
     End Sub
@@ -58,7 +52,7 @@ Public Class JobTests
         Ui.Run(Sub()
                    Dim first = Ui.Glossary(Ui.Term("Alpha"))
                    Dim second = Ui.Glossary(Ui.Term("Beta"))
-                   ClearHistory()
+                   Ui.ClearHistory()
                    Dim main = Ui.Start(first)
                    main.termMap.Add("Unsaved", Ui.Term("Unsaved"))
 
@@ -79,7 +73,7 @@ Public Class JobTests
         Ui.Run(Sub()
                    Dim first = Ui.Glossary(Ui.Term("Alpha"))
                    Dim second = Ui.Glossary(Ui.Term("Beta"))
-                   ClearHistory()
+                   Ui.ClearHistory()
                    Ui.Settings.OpenHistory1 = first
                    Ui.Settings.OpenHistory2 = second
                    Dim main = Ui.Start(first)
@@ -213,21 +207,20 @@ Public Class JobTests
                    Dim main = Ui.Start(Ui.Glossary(Ui.Term("Alpha", ruby:="あるふぁ", group:="ギリシャ", status:=TermDAO.STATUS_FIX),
                                                    Ui.Term("Beta", ruby:="べーた", status:=TermDAO.STATUS_PENDING),
                                                    Ui.Term("Gamma")))
-                   Dim shown = Function() main.ListTerm.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t).ToArray()
 
                    main.TextFilterTerm.Text = "ａＬ"
-                   Assert.Equal({"Alpha"}, shown())
+                   Assert.Equal({"Alpha"}, Ui.Rows(main))
                    main.TextFilterTerm.Text = ""
                    main.TextFilterRuby.Text = "ベ"
-                   Assert.Equal({"Beta"}, shown())
+                   Assert.Equal({"Beta"}, Ui.Rows(main))
                    main.TextFilterRuby.Text = ""
                    main.TextFilterGroup.Text = "ぎりしゃ"
-                   Assert.Equal({"Alpha"}, shown())
+                   Assert.Equal({"Alpha"}, Ui.Rows(main))
                    main.TextFilterGroup.Text = ""
                    main.cPending.Checked = True
-                   Assert.Equal({"Beta"}, shown())
+                   Assert.Equal({"Beta"}, Ui.Rows(main))
                    main.cPending.Checked = False
-                   Assert.Equal({"Alpha", "Beta", "Gamma"}, shown())
+                   Assert.Equal({"Alpha", "Beta", "Gamma"}, Ui.Rows(main))
                End Sub)
     End Sub
 
@@ -273,7 +266,7 @@ Public Class JobTests
     Public Sub Settings_turn_off_auto_save_and_clear_the_open_history()
         Ui.Run(Sub()
                    Dim file = Ui.Glossary(Ui.Term("Alpha"))
-                   ClearHistory()
+                   Ui.ClearHistory()
                    Ui.Settings.OpenHistory1 = file
                    Ui.Settings.AutoSave = "1"
                    Dim main = Ui.Start(file)

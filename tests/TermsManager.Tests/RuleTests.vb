@@ -112,9 +112,7 @@ Public Class RuleTests
     Public Sub Opening_files_in_one_run_fills_the_history_slots_in_order()
         Ui.Run(Sub()
                    Dim files = {Ui.Glossary(Ui.Term("A")), Ui.Glossary(Ui.Term("B")), Ui.Glossary(Ui.Term("C"))}
-                   For i = 1 To 10
-                       Ui.Settings("OpenHistory" & i) = ""
-                   Next
+                   Ui.ClearHistory()
                    Dim main = Ui.Start(Ui.Glossary())
                    For Each file In files
                        Ui.AnswerFileDialog(file)
@@ -134,13 +132,12 @@ Public Class RuleTests
                                                    Ui.Term("Pending", status:=TermDAO.STATUS_PENDING),
                                                    Ui.Term("Todo", status:=TermDAO.STATUS_TODO),
                                                    Ui.Term("None")))
-                   Dim shown = Function() main.ListTerm.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t).ToArray()
 
                    main.cFix.Checked = True
                    main.cTODO.Checked = True
-                   Assert.Equal({"Fix", "Todo"}, shown())
+                   Assert.Equal({"Fix", "Todo"}, Ui.Rows(main))
                    main.cPending.Checked = True
-                   Assert.Equal({"Fix", "None", "Pending", "Todo"}, shown())
+                   Assert.Equal({"Fix", "None", "Pending", "Todo"}, Ui.Rows(main))
                End Sub)
     End Sub
 

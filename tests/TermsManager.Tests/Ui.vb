@@ -83,6 +83,17 @@ Friend NotInheritable Class Ui
         Return Forms.FormMain
     End Function
 
+    Public Shared Sub ClearHistory()
+        For i = 1 To 10
+            Settings("OpenHistory" & i) = ""
+        Next
+    End Sub
+
+    ''' <summary>The terms the list shows, in order of their text.</summary>
+    Public Shared Function Rows(main As FormMain) As String()
+        Return main.ListTerm.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t).ToArray()
+    End Function
+
     ''' <summary>Writes a glossary file through the program's own save.</summary>
     Public Shared Function Glossary(ParamArray terms As TermDAO()) As String
         Dim file = TempFile("glossary.xml")
