@@ -1054,8 +1054,8 @@ Public Class FormMain
 
         '設定にPATHの書き込みを行う
         My.Settings.TermList = fname
-        ' Here the returned value is shown in lblPath only; TermList keeps fname, and the settings
-        ' are not saved in this method.
+        ' Here the returned value is shown in lblPath only; TermList keeps fname unless the file
+        ' cannot be read, and the settings are not saved in this method.
         lblPath.Text = comFunction.LoadFromXML(termMap)
 
         'リストのリロード

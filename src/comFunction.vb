@@ -139,14 +139,18 @@ Module comFunction
                                     term.STATUS = xr.Value
                                 Case "Description"
                                     term.DESCRIPTION = BackToReplaceTag(xr.Value)
-                                    ' A repeated term makes Add throw, which stops reading at that
-                                    ' point.
+                                    ' A repeated term makes Add throw, and the Catch below refuses
+                                    ' the whole file.
                                     _tmpTermMap.Add(term.TERM, term)
                                     term = New TermDAO()
                             End Select
                     End Select
                 End While
             Catch ex As Exception
+                ' 読み込めない用語集は開かず、次の保存で上書きしないよう結び付けも外す
+                MsgBox("用語集を読み込めませんでした。" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
+                _tmpTermMap = termMap
+                path = ""
             Finally
                 xr.Close()
                 fs.Close()
@@ -155,8 +159,8 @@ Module comFunction
 
         End Try
 
-        ' Reached after any error too: a missing or broken file gives an empty or partial map, and
-        ' the path stays in the settings.
+        ' Reached after any error too: a missing file gives an empty map and its path stays in the
+        ' settings; a broken one leaves the caller's map as it was and clears the path.
         termMap = _tmpTermMap
         My.Settings.TermList = path
         Return path

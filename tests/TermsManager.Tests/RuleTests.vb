@@ -159,16 +159,22 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub Loading_stops_at_a_repeated_term_and_a_missing_file_gives_an_empty_list()
+    Public Sub Loading_refuses_a_file_with_a_repeated_term_and_a_missing_file_gives_an_empty_list()
         Ui.Run(Sub()
                    Dim file = Ui.TempFile("repeated.xml")
-                   IO.File.WriteAllText(file, "<termMap><Term>A</Term><Description>1</Description><Term>A</Term><Description>2</Description><Term>B</Term><Description>3</Description></termMap>")
-                   Ui.Settings.TermList = file
-                   Dim map As New Hashtable
-                   comFunction.LoadFromXML(map)
-                   Assert.Equal({"A"}, map.Keys.Cast(Of String)().ToArray())
-                   Assert.Equal("1", DirectCast(map("A"), TermDAO).DESCRIPTION)
+                   Dim text = "<termMap><Term>A</Term><Description>1</Description><Term>A</Term><Description>2</Description><Term>B</Term><Description>3</Description></termMap>"
+                   IO.File.WriteAllText(file, text)
+                   Dim told = Ui.AnswerMessage("OK")
+                   Dim main = Ui.Start(file)
+                   Assert.True(told())
+                   Assert.Equal(0, main.termMap.Count)
+                   Assert.Equal("", Ui.Settings.TermList)
+                   main.termMap.Add("C", Ui.Term("C"))
+                   Ui.AnswerFileDialog(Ui.TempFile("other.xml"))
+                   main.btnSave.PerformClick()
+                   Assert.Equal(text, IO.File.ReadAllText(file))
 
+                   Dim map As New Hashtable
                    Dim missing = Ui.TempFile("missing.xml")
                    Ui.Settings.TermList = missing
                    Assert.Equal(missing, comFunction.LoadFromXML(map))
