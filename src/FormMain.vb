@@ -67,14 +67,12 @@ Public Class FormMain
         ' line and becomes one term.
         strArr = Split(args.Text, vbCrLf)
         For Each key As String In strArr
-            If Not isNull(key) Then
+            ' 登録済みの用語は上書きせずに飛ばす
+            If Not isNull(key) AndAlso Not termMap.ContainsKey(key) Then
                 ' Records captured this way carry only TERM; all other fields keep the TermDAO
                 ' defaults.
                 rec = New TermDAO
                 rec.TERM = key
-                ' Hashtable.Add raises ArgumentException when the key already exists, so a line
-                ' matching an existing term ends the loop, and the later lines and the ReloadTerm
-                ' below do not run.
                 termMap.Add(rec.TERM, rec)
                 Dialog_Clipboard.lblStatus.Text = "用語登録しました -> 「" + rec.TERM + "」"
             End If

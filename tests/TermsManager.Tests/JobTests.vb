@@ -307,12 +307,12 @@ Public Class JobTests
     <Fact>
     Public Sub Clipboard_lines_become_terms_only_while_the_dialog_is_open()
         Ui.Run(Sub()
-                   Dim main = Ui.Start(Ui.Glossary(Ui.Term("Alpha")))
+                   Dim main = Ui.Start(Ui.Glossary(Ui.Term("Alpha", "a")))
                    Dim dialog = Ui.Forms.Dialog_Clipboard
                    Dim status = ""
 
                    Ui.WhenShown(dialog, Sub(f)
-                                            Clipboard.SetText("Gamma" & vbCrLf & "　" & vbCrLf & "Delta")
+                                            Clipboard.SetText("Gamma" & vbCrLf & "　" & vbCrLf & "Alpha" & vbCrLf & "Delta")
                                             Ui.PumpUntil(Function() dialog.lblStatus.Text.Contains("Delta"))
                                             status = dialog.lblStatus.Text
                                             dialog.btnClose.PerformClick()
@@ -322,6 +322,7 @@ Public Class JobTests
                    Assert.Equal("用語登録しました -> 「Delta」", status)
                    Assert.Equal({"Alpha", "Delta", "Gamma"}, main.termMap.Keys.Cast(Of String)().OrderBy(Function(k) k).ToArray())
                    Assert.Equal(3, main.ListTerm.Items.Count)
+                   Assert.Equal("a", DirectCast(main.termMap("Alpha"), TermDAO).DESCRIPTION)
 
                    Clipboard.SetText("Epsilon")
                    Assert.True(Ui.PumpUntil(Function() main.Label8.Text = "Epsilon"))
