@@ -16,7 +16,7 @@ Public Class FormMain
     ''' <summary>
     ''' This is the signature used to marshal AddString onto the UI thread from ThreadProc.
     ''' </summary>
-    Public Delegate Sub Delegate_AddString(ByVal str As String)
+    Public Delegate Sub Delegate_AddString(ByVal str As String, ByVal search As Thread)
     ''' <summary>
     ''' Created in the field initializer, so it exists before New attaches its handler.
     ''' </summary>
@@ -25,6 +25,7 @@ Public Class FormMain
     ''' Written on the UI thread right before each search thread starts, and read by ThreadProc.
     ''' </summary>
     Private searchStr As String ' 関連用語の検索文字列
+    Private searchThread As Thread ' 最後に起動した関連用語の検索
 
     ''--------------------------------------------------------------------------------------
     '   処理名      : Form_Constructor
@@ -284,8 +285,9 @@ Public Class FormMain
                 '  関連用語検索起動
                 Dim thread As New Thread(AddressOf ThreadProc)
                 ' Assigned before Start so the new thread reads this term. The next selection
-                ' overwrites this shared field.
+                ' overwrites this shared field and searchThread, so this search then adds nothing.
                 searchStr = term.TERM
+                searchThread = thread
                 thread.Start() ' スレッドの開始
 
             End If
@@ -668,6 +670,7 @@ Public Class FormMain
             ' The same ordering as in setDescription applies: searchStr is set before the thread
             ' starts.
             searchStr = term.TERM
+            searchThread = thread
             thread.Start() ' スレッドの開始
 
         End If
@@ -777,11 +780,13 @@ Public Class FormMain
                 d = AddressOf AddString
                 ' Invoke blocks this thread until AddString has run. ListRelation is Sorted, so
                 ' the arrival order does not affect the display order.
-                ListRelation.Invoke(d, str)
+                ListRelation.Invoke(d, str, Thread.CurrentThread)
             Next
 
         Catch ex As ThreadAbortException
             Console.WriteLine("スレッド強制終了！")
+        Catch ex As InvalidOperationException
+            ' 検索中に用語集が変わった: 変えた側の再表示で新しい検索が起動される
         End Try
 
     End Sub
@@ -793,8 +798,9 @@ Public Class FormMain
     '   返り値      : なし
     '   備考        : なし
     '--------------------------------------------------------------------------------------
-    Private Sub AddString(ByVal str As String)
-        ListRelation.Items.Add(str)
+    Private Sub AddString(ByVal str As String, ByVal search As Thread)
+        ' 後から起動された検索があれば、古い検索の結果は追記しない
+        If search Is searchThread Then ListRelation.Items.Add(str)
     End Sub
 
 

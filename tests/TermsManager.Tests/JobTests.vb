@@ -198,6 +198,12 @@ Public Class JobTests
                    Assert.Contains("用語：<b>Alpha</b>", TempHtml())
                    Assert.Equal("Alpha", main.ListTerm.SelectedItems(0).Text)
                    Assert.True(Ui.PumpUntil(Function() main.ListRelation.Items.Contains("Beta")))
+
+                   Ui.Raise(main.ListTerm, "OnClick", EventArgs.Empty)
+                   SelectRow(main, "Beta")
+                   Ui.Raise(main.ListTerm, "OnClick", EventArgs.Empty)
+                   Ui.PumpUntil(Function() False, 1)
+                   Assert.Equal({"Alpha"}, main.ListRelation.Items.Cast(Of String)().ToArray())
                End Sub)
     End Sub
 
