@@ -738,12 +738,12 @@ Partial Class FormMain
         '
         'SaveFileDialog1
         '
-        Me.SaveFileDialog1.DefaultExt = "用語集|*.xml"
+        Me.SaveFileDialog1.DefaultExt = "xml"
         Me.SaveFileDialog1.Filter = "用語集|*.xml"
         '
         'SaveFileDialog2
         '
-        Me.SaveFileDialog2.DefaultExt = "用語集(html)|*.html"
+        Me.SaveFileDialog2.DefaultExt = "html"
         Me.SaveFileDialog2.Filter = "用語集(html)|*.html"
         '
         'Label8

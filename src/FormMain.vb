@@ -1090,7 +1090,7 @@ Public Class FormMain
         SaveFileDialog1.InitialDirectory = Application.LocalUserAppDataPath
         SaveFileDialog1.AddExtension = True
         SaveFileDialog1.FileName = "新規用語集"
-        SaveFileDialog1.DefaultExt = "用語集|*.xml"
+        SaveFileDialog1.DefaultExt = "xml"
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             ' 現在の用語集をセーブ
@@ -1339,7 +1339,7 @@ Public Class FormMain
         If termMap.Count > 0 Then
             '用語集のPath
             SaveFileDialog2.InitialDirectory = IO.Path.GetDirectoryName(lblPath.Text)
-            SaveFileDialog2.DefaultExt = "用語集(html)|*.html"
+            SaveFileDialog2.DefaultExt = "html"
 
             ' FileNameの指定がある->その名称でHTMLファイルを作成する
             If SaveFileDialog2.ShowDialog() = DialogResult.OK Then
