@@ -474,12 +474,12 @@ Public Class FormMain
     '--------------------------------------------------------------------------------------
     Private Sub menuMod_Click(sender As Object, e As EventArgs) Handles menuMod.Click
         ' With nothing selected, SelectedItems(0) throws, and the empty Catch turns the menu click
-        ' into a no-op.
+        ' into a no-op; other failures go on to the program's error handling, as from btnMod.
         Try
             Dim item As ListViewItem = ListTerm.SelectedItems(0)
             Dim term As TermDAO = termMap(item.Text)
             TermMod(term)
-        Catch ex As Exception
+        Catch ex As ArgumentOutOfRangeException
 
         End Try
     End Sub
@@ -518,14 +518,13 @@ Public Class FormMain
     '   備考        : なし
     '--------------------------------------------------------------------------------------
     Private Sub TermListSelect(ByVal term As TermDAO)
-        ' FindItemWithText matches by prefix, so a longer term that starts with the same text and
-        ' appears earlier in the list can be selected instead.
-        Dim item As ListViewItem = ListTerm.FindItemWithText(term.TERM)
+        ' Whole-text match, not the default prefix match that could pick a longer term.
+        Dim item As ListViewItem = ListTerm.FindItemWithText(term.TERM, False, 0, False)
         If item Is Nothing Then
             ' If the current filter hides the term, it is appended to the list so it can still be
             ' selected and shown.
             AddTerm(term)
-            item = ListTerm.FindItemWithText(term.TERM)
+            item = ListTerm.FindItemWithText(term.TERM, False, 0, False)
         End If
         item.Focused = True
         item.Selected = True
@@ -821,12 +820,12 @@ Public Class FormMain
             Dim key = listbox.SelectedItems(0)
             Dim term As TermDAO = termMap(key)
 
-            ' The same prefix match as in TermListSelect applies here; a hidden term is appended
-            ' so it can be selected.
-            Dim item As ListViewItem = ListTerm.FindItemWithText(term.TERM)
+            ' The same whole-text match as in TermListSelect applies here; a hidden term is
+            ' appended so it can be selected.
+            Dim item As ListViewItem = ListTerm.FindItemWithText(term.TERM, False, 0, False)
             If item Is Nothing Then
                 AddTerm(term)
-                item = ListTerm.FindItemWithText(term.TERM)
+                item = ListTerm.FindItemWithText(term.TERM, False, 0, False)
             End If
             item.Focused = True
             item.Selected = True

@@ -289,17 +289,17 @@ Module comFunction
         tmp &= "</div>"
         tmp &= "<div id='term-box' style='float: left; width:15%;height: 81%; border-right: 1px solid #777777; overflow-y: scroll;'>"
         tmp &= "<table><tr><td width='10'>&nbsp;</td><td>"
-        ' Links use '#' plus the term, matching the form ids below; both loops read the same table
-        ' in its own unsorted order.
+        ' Links use '#' plus the escaped term, matching the form ids below; both loops read the same
+        ' table in its own unsorted order.
         For Each term As TermDAO In termMap.Values
-            tmp &= "<p><a href='#" & term.TERM & "'>" & term.TERM & "</a></p>"
+            tmp &= "<p><a href='#" & Net.WebUtility.HtmlEncode(term.TERM) & "'>" & term.TERM & "</a></p>"
         Next
         tmp &= "</td></tr></table>"
         tmp &= "</div>"
         tmp &= "<div id='description-box' style='float: right;text-align: left; width: 84%; height: 81%; overflow-y: scroll;'>"
         tmp &= "<br>"
         For Each term As TermDAO In termMap.Values
-            tmp &= "<form id='" & term.TERM & "'>"
+            tmp &= "<form id='" & Net.WebUtility.HtmlEncode(term.TERM) & "'>"
             tmp &= getTitle(term)
             tmp &= getDescription(term)
             tmp &= "</form><br><br>"
