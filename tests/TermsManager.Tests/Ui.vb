@@ -152,7 +152,6 @@ Friend NotInheritable Class Ui
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))
     End Function
 
-    ''' <summary>Raises an event of a control as a click or key would, through its protected On... method.</summary>
     ''' <summary>Raises an event of a control as a click would, through its protected On... method.</summary>
     Public Shared Sub Raise(target As Control, method As String, args As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {args})
