@@ -65,8 +65,8 @@ Public Class FormDetail
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         If (TabControl1.SelectedIndex = 1) Then
             ' The preview is rebuilt from the current input every time this tab is opened.
-            Dim previewUri = comFunction.createTempHtml(InputToTermDao())
-            htmlPreview.Navigate(New Uri(CStr(previewUri)))
+            Dim previewUri As String = comFunction.createTempHtml(InputToTermDao())
+            htmlPreview.Navigate(New Uri(previewUri))
         End If
 
 

@@ -853,7 +853,7 @@ Public Class FormMain
         If My.Settings.AutoSave = "1" Then
             Dialog_Setting.chkAutoSave.Checked = True
         End If
-        Dim ret As DialogResult = Dialog_Setting.ShowDialog()
+        Dialog_Setting.ShowDialog()
     End Sub
 
 

@@ -306,8 +306,7 @@ Module comFunction
         Next
         tmp &= "</div>"
 
-        Dim DayTime As DateTime = DateTime.Now
-        Dim now As String = DayTime.ToString("yyyy/MM/dd HH:mm")
+        Dim now As String = DateTime.Now.ToString("yyyy/MM/dd HH:mm")
 
         tmp &= "<div id='copyright-box' style='clear: both;width: 100%;border-top: 1px solid #777777; background-color : #DDDDDD;'>"
         tmp &= "<div align='center'>created by Terms Maker<br>" & now & "</div><br>"
