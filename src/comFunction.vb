@@ -217,14 +217,14 @@ Module comFunction
         Dim ttl = getTitle(term)
         Dim desc As String = getDescription(term)
 
-        Dim isExistHtmlTag As Boolean = False
+        Dim isNoHtmlTag As Boolean = False
         If desc.Length >= 6 Then
             ' A description beginning with "<html>" in any case is written as is, without the
             ' title; a status notice put before it means it is wrapped after all.
-            isExistHtmlTag = (UCase(desc.Substring(0, 6)) <> "<HTML>")
+            isNoHtmlTag = (UCase(desc.Substring(0, 6)) <> "<HTML>")
         End If
 
-        If (isExistHtmlTag) Or desc.Length < 6 Then
+        If (isNoHtmlTag) Or desc.Length < 6 Then
             ttl = "<head><meta content='text/html' charset='UTF-8'>" & ttl & "</head>"
             desc = "<html>" & ttl & desc & "</html>"
         End If
