@@ -47,11 +47,11 @@ Public Class FormDetail
         term.DESCRIPTION = txtDescription.Text
         ' If no status is checked, STATUS stays unset.
         If rFix.Checked Then
-            term.STATUS = "完成"
+            term.STATUS = TermDAO.STATUS_FIX
         ElseIf rPending.Checked Then
-            term.STATUS = "書きかけ"
+            term.STATUS = TermDAO.STATUS_PENDING
         ElseIf rTODO.Checked Then
-            term.STATUS = "TODO"
+            term.STATUS = TermDAO.STATUS_TODO
         End If
         Return term
     End Function

@@ -364,13 +364,13 @@ Public Class FormMain
                 If isFix Then
                     ' This is a plain assignment, not Or, so it must stay first in the chain;
                     ' moving it below the others would discard their results.
-                    boolOR = item.STATUS = "完成"
+                    boolOR = item.STATUS = TermDAO.STATUS_FIX
                 End If
                 If isPending Then
-                    boolOR = boolOR Or item.STATUS = "書きかけ"
+                    boolOR = boolOR Or item.STATUS = TermDAO.STATUS_PENDING
                 End If
                 If isTODO Then
-                    boolOR = boolOR Or item.STATUS = "TODO"
+                    boolOR = boolOR Or item.STATUS = TermDAO.STATUS_TODO
                 End If
 
                 'すべての内容にかぶっている場合のみ表示
@@ -598,11 +598,11 @@ Public Class FormMain
                 .txtDescription.Text = term.DESCRIPTION
 
                 '状態の設定
-                If term.STATUS = "完成" Then
+                If term.STATUS = TermDAO.STATUS_FIX Then
                     .rFix.Checked = True
-                ElseIf term.STATUS = "書きかけ" Then
+                ElseIf term.STATUS = TermDAO.STATUS_PENDING Then
                     .rPending.Checked = True
-                ElseIf term.STATUS = "TODO" Then
+                ElseIf term.STATUS = TermDAO.STATUS_TODO Then
                     .rTODO.Checked = True
                 End If
 
